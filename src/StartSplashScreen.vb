@@ -1,0 +1,7 @@
+Public NotInheritable Class StartSplashScreen
+
+    Private Sub StartSplashScreen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        lblVersion.Text = "Version " & My.Application.Info.Version.ToString
+    End Sub
+
+End Class

@@ -1,0 +1,3 @@
+Public Class frmDisclaimer
+
+End Class
