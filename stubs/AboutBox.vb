@@ -5,7 +5,7 @@ Namespace AboutBox
         Inherits Form
 
         Public Sub New()
-            Dim program As Reflection.Assembly = Reflection.Assembly.GetEntryAssembly()
+            Dim program As Reflection.Assembly = If(Reflection.Assembly.GetEntryAssembly(), Reflection.Assembly.GetCallingAssembly())
             Dim product As String = CType(Attribute.GetCustomAttribute(program, GetType(Reflection.AssemblyProductAttribute)), Reflection.AssemblyProductAttribute).Product
             Dim lblProduct As New Label With {.Text = product & vbNewLine & "Version " & program.GetName().Version.ToString(), _
                                               .Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter}
