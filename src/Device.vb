@@ -78,7 +78,7 @@ Public Class Device
 
     Public ReadOnly Property USB_Bridge_Status() As Boolean
         Get
-            MyConnector.targetAttached()
+            Return MyConnector.targetAttached()
         End Get
     End Property
 
@@ -180,8 +180,8 @@ Public Class Device
         End If
 
 
-        ' Always True, so a rejected byte shows only as an unchanged _WLED.
-        Return True
+        ' False when the byte was not cached.
+        Return (temp And &H3) = &H0
     End Function
 
     Public Function WritePreLogicWaveformsToDevice() As Boolean
@@ -225,8 +225,7 @@ Public Class Device
 
         Try
 
-            ' Sends value as given, whether or not it was cached. The ack flag comes from its bit
-            ' 7.
+            ' Sends value only once it was cached. The ack flag comes from its bit 7.
             ret = MyConnector.easyScale_WriteByteToRegister_V2(HardwareAddress, value, _
                     _busSpeed, _Ack, True, ReturnAck)
 
@@ -276,12 +275,11 @@ Public Class Device
     End Sub
 
     ''' <summary>
-    ''' Returns True whatever the write reports.
+    ''' Returns what the write reports.
     ''' </summary>
     Public Function LoadAllRegistersIntoEVM() As Boolean
         Dim ReturnAck As Boolean
-        Me.WriteByteToDevice(Me._WLED, ReturnAck)
-        Return True
+        Return Me.WriteByteToDevice(Me._WLED, ReturnAck)
     End Function
 
 End Class

@@ -89,17 +89,17 @@ Public Class InterfaceHandler
     Private Sub SaveConfigurationFile(ByRef f As frmGUI)
         Dim fs As FileStream
 
-        f.OpenFileDialog1.InitialDirectory = myPreferences.ConfigPath
-        If f.OpenFileDialog1.CheckPathExists Then
+        f.SaveFileDialog1.InitialDirectory = myPreferences.ConfigPath
+        If Directory.Exists(myPreferences.ConfigPath) Then
         Else
-            f.OpenFileDialog1.InitialDirectory = ""
+            f.SaveFileDialog1.InitialDirectory = ""
         End If
 
         f.SaveFileDialog1.Filter = "TPS624xx Files (*.xml) |*.xml"
         f.SaveFileDialog1.DefaultExt = "xml"
         f.SaveFileDialog1.OverwritePrompt = True
         f.SaveFileDialog1.Title = "Save Configuration File As ..."
-        f.OpenFileDialog1.RestoreDirectory = True
+        f.SaveFileDialog1.RestoreDirectory = True
 
         If f.SaveFileDialog1.ShowDialog = DialogResult.OK Then
             Dim FilePath As String
@@ -122,7 +122,7 @@ Public Class InterfaceHandler
         Dim fs As FileStream
 
         f.OpenFileDialog1.InitialDirectory = myPreferences.ConfigPath
-        If f.OpenFileDialog1.CheckPathExists Then
+        If Directory.Exists(myPreferences.ConfigPath) Then
         Else
             f.OpenFileDialog1.InitialDirectory = ""
         End If
@@ -134,6 +134,7 @@ Public Class InterfaceHandler
 
         If f.OpenFileDialog1.ShowDialog = DialogResult.OK Then
             Dim s As Object = New Soap.SoapFormatter
+            s.Binder = New KnownTypesBinder(GetType(Device), GetType(Controller), GetType(xUSBProtocol.xUSBProtocol.EasyScaleSpeed))
             Try
                 fs = File.OpenRead(f.OpenFileDialog1.FileName)
                 Dim temp As New TPS6116x.Device(myDevice.ControllerInfo.PN)
@@ -186,6 +187,7 @@ Public Class InterfaceHandler
     End Sub
     Private Sub LoadPreferencesFile(ByRef f As frmGUI)
         Dim s As New Soap.SoapFormatter
+        s.Binder = New KnownTypesBinder(GetType(Preferences))
 
         Dim FilePath As String = "preferences.xml"
         Dim myFile As FileInfo
@@ -295,6 +297,10 @@ Public Class InterfaceHandler
         f.lblBitNotSet.ForeColor = pref.OffFontColor
         f.txtConfigPath.Text = pref.ConfigPath
         f.txtTestPath.Text = pref.TestPath
+        f.chkDisableXLink.Checked = pref.DisableCrossLink
+        f.txtNumSteps.Text = pref.NumSteps
+        f.chkSaveVref.Checked = pref.SaveVref
+        f.txtVref.Text = pref.Vref.ToString(Globalization.CultureInfo.InvariantCulture)
 
         UpdatingInterfaceNow = False
     End Sub
@@ -328,6 +334,7 @@ Public Class InterfaceHandler
                     chbox.Text = "EasyScale Mode"
                     If Not RetVal Then
                         f.lblErrorMessage.Text = "Error Communicating with USB device."
+                        f.lblErrorMessage.Visible = True
                     Else
                         f.lblErrorMessage.Visible = False
                     End If
@@ -336,6 +343,7 @@ Public Class InterfaceHandler
                     chbox.Text = "IC Disabled"
                     If Not RetVal Then
                         f.lblErrorMessage.Text = "Error Communicating with USB device."
+                        f.lblErrorMessage.Visible = True
                     Else
                         f.lblErrorMessage.Visible = False
                     End If

@@ -75,6 +75,10 @@ Public Class MenuTests
         Assert.Equal("Error:", dialogs(1).Text)
         Assert.Equal("File wasn't Loaded.", f.StatusStrip1.Items(0).Text)
         Assert.Equal("159", f.lblReg00.Text)
+
+        ' A SOAP file of another type is refused before any object of that type is made.
+        dialogs = AnswerDialogs(Sub() f.MyInterface.MenuItemPressed("Load Configuration File", f), Sub(d) ChooseFile(d, Path.Combine(Folder, "preferences.xml")), Close)
+        Assert.Equal("Error", dialogs(1).Text)
     End Sub
 
     <Fact>

@@ -28,6 +28,9 @@ Public Class PreferencesTests
         Assert.True(restarted.optWeight.Checked)
         Assert.Equal(Color.Yellow.ToArgb(), restarted.reg00.BitSetBackColor.ToArgb())
         Assert.Equal("16", restarted.reg00.Controls("bit4").Text)
+        Assert.Equal("10000", restarted.txtNumSteps.Text)
+        Assert.Equal("0.75", restarted.txtVref.Text)
+        Assert.True(restarted.chkDisableXLink.Checked)
     End Sub
 
     <Fact>

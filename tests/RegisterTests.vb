@@ -64,13 +64,20 @@ Public Class RegisterTests
     Public Sub TheDeviceCachesNoByteWithBit5Or6Set()
         Dim evm As New TPS6116x.Device("TPS61160")
 
-        evm.WriteByteToVirtualDevice(&H25)
+        Assert.False(evm.WriteByteToVirtualDevice(&H25))
         Assert.Equal(&H80, evm.WLED)
         Assert.False(evm.Ack)
 
-        evm.WriteByteToVirtualDevice(&H9F)
+        Assert.True(evm.WriteByteToVirtualDevice(&H9F))
         Assert.Equal(&H9F, evm.WLED)
         Assert.True(evm.Ack)
+
+        evm.Open_USB_Bridge()
+        evm.WritePreLogicWaveformsToDevice()
+        Assert.True(evm.USB_Bridge_Status)
+        Dim ack As Boolean
+        Assert.Equal("", BusLines(Sub() Assert.False(evm.WriteByteToDevice(&HBF, ack))))
+        Assert.Equal(&H9F, evm.WLED)
     End Sub
 
 End Class
