@@ -8,7 +8,7 @@ Public Class Controller
     Private _WLEDVoltages(32) As Double
 
     Sub New(ByVal PN As String)
-        tpscntrlType = New String(PN)
+        tpscntrlType = PN
         Me.setControllerProperties()
     End Sub
 

@@ -103,8 +103,7 @@ Public Class Device
     Public ReadOnly Property BridgeVersionNeeded() As String
         Get
             ' Gives "18.3.3" from the three constants.
-            Return New String(CType(_FirmwareFamilyCode, String) & "." & _
-                                            CType(_FirmwareMajorVersion, String) & "." & CType(_FirmwareMinorVersion, String))
+            Return _FirmwareFamilyCode & "." & _FirmwareMajorVersion & "." & _FirmwareMinorVersion
         End Get
     End Property
 
