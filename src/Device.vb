@@ -219,7 +219,7 @@ Public Class Device
         If Not WriteByteToVirtualDevice(value) Then
             Return False
         End If
-        Dim ret, retAck As xUSBProtocol.xUSBProtocol.Status
+        Dim ret As xUSBProtocol.xUSBProtocol.Status
 
 
         Try
@@ -228,7 +228,7 @@ Public Class Device
             ret = MyConnector.easyScale_WriteByteToRegister_V2(HardwareAddress, value, _
                     _busSpeed, _Ack, True, ReturnAck)
 
-            If ret = xUSBProtocol.xUSBProtocol.Status.OK And retAck = xUSBProtocol.xUSBProtocol.Status.OK Then
+            If ret = xUSBProtocol.xUSBProtocol.Status.OK Then
                 Return True
             Else
                 Return False
