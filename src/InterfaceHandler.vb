@@ -133,12 +133,11 @@ Public Class InterfaceHandler
         f.OpenFileDialog1.RestoreDirectory = True
 
         If f.OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            Dim s As Object = New Soap.SoapFormatter
+            Dim s As New Soap.SoapFormatter
             s.Binder = New KnownTypesBinder(GetType(Device), GetType(Controller), GetType(xUSBProtocol.xUSBProtocol.EasyScaleSpeed))
             Try
                 fs = File.OpenRead(f.OpenFileDialog1.FileName)
-                Dim temp As New TPS6116x.Device(myDevice.ControllerInfo.PN)
-                temp = s.deserialize(fs)
+                Dim temp As Device = s.Deserialize(fs)
                 f.StatusStrip1.Items(0).Text = "File Loaded."
                 temp.CreatNewConnector()
                 myDevice = temp
