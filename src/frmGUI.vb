@@ -41,7 +41,7 @@ Public Class frmGUI
     Private Sub cmdButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdWrite00.Click, _
     cmdWriteAll.Click, cmdPrelogic.Click
         ' Buttons are routed by control name.
-        If LoadingFinished Then MyInterface.CommandButtonPressed(CType(sender, Object).name, Me)
+        If LoadingFinished Then MyInterface.CommandButtonPressed(CType(sender, Button).Name, Me)
     End Sub
 
     Private Sub RadioButton_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optHex.CheckedChanged, optDecimal.CheckedChanged
